@@ -27,6 +27,10 @@ Public Class Form1Tests
         Mouse("Up", 50, y)
     End Sub
 
+    Private Sub AssertPixel(c As Color, x As Integer, y As Integer)
+        Assert.Equal(c.ToArgb(), canvas.GetPixel(x, y).ToArgb())
+    End Sub
+
     ' True when the pixel at (x, y), or one beside it, has the colour c.
     Private Shared Function Near(image As Image, x As Integer, y As Integer, c As Color) As Boolean
         For dx = -1 To 1
@@ -39,7 +43,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub OpensWithWhiteCanvasRedPenAndLine()
-        Assert.Equal(Color.White.ToArgb(), canvas.GetPixel(0, 0).ToArgb())
+        AssertPixel(Color.White, 0, 0)
         Assert.True(f.RdRed.Checked)
         Assert.True(f.RdLine.Checked)
     End Sub
@@ -51,9 +55,9 @@ Public Class Form1Tests
         Mouse("Move", 50, 50)
         Mouse("Up", 50, 50)
         Assert.Same(canvas, f.PictureBox1.Image)
-        Assert.Equal(Color.Red.ToArgb(), canvas.GetPixel(30, 10).ToArgb())
-        Assert.Equal(Color.Red.ToArgb(), canvas.GetPixel(50, 30).ToArgb())
-        Assert.Equal(Color.White.ToArgb(), canvas.GetPixel(30, 30).ToArgb())
+        AssertPixel(Color.Red, 30, 10)
+        AssertPixel(Color.Red, 50, 30)
+        AssertPixel(Color.White, 30, 30)
     End Sub
 
     ' The preview spans (20,20)-(60,50) and the release (20,20)-(100,80): both shapes have their
@@ -83,8 +87,8 @@ Public Class Form1Tests
         Stroke(10)
         f.RdGreen.PerformClick()
         Stroke(20)
-        Assert.Equal(Color.Blue.ToArgb(), canvas.GetPixel(30, 10).ToArgb())
-        Assert.Equal(Color.Green.ToArgb(), canvas.GetPixel(30, 20).ToArgb())
+        AssertPixel(Color.Blue, 30, 10)
+        AssertPixel(Color.Green, 30, 20)
     End Sub
 
     <Fact>
@@ -92,8 +96,8 @@ Public Class Form1Tests
         f.TBPixcelSize.Value = 5
         f.RdBlue.PerformClick()
         Stroke(30)
-        Assert.Equal(Color.Blue.ToArgb(), canvas.GetPixel(30, 32).ToArgb())
-        Assert.Equal(Color.White.ToArgb(), canvas.GetPixel(30, 35).ToArgb())
+        AssertPixel(Color.Blue, 30, 32)
+        AssertPixel(Color.White, 30, 35)
     End Sub
 
     <Fact>
@@ -104,7 +108,7 @@ Public Class Form1Tests
         Mouse("Move", 60, 50)
         f.BtnClear.PerformClick()
         Assert.Same(canvas, f.PictureBox1.Image)
-        Assert.Equal(Color.White.ToArgb(), canvas.GetPixel(30, 10).ToArgb())
+        AssertPixel(Color.White, 30, 10)
     End Sub
 
     ' Fills Mono's save dialog once BtnSave shows it: file name, "Save as type" item, then button.
