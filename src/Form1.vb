@@ -47,12 +47,14 @@ Public Class Form1
                 ' Lines are drawn straight onto bmp. The start point then moves to the current
                 ' point, so the segments chain into one freehand stroke.
                 g.DrawLine(myPen, x_access, y_access, e.X, e.Y)
+                g.Dispose()
                 x_access = e.X
                 y_access = e.Y
             Else
                 myPen.Width = TBPixcelSize.Value
                 ' Each move copies the committed canvas, so the shape preview is drawn on the
                 ' copy. Earlier previews vanish and bmp stays unchanged until MouseUp.
+                bmpnew.Dispose() ' the previous preview copy
                 bmpnew = New Bitmap(bmp)
                 PictureBox1.Image = bmpnew
                 Dim g As Graphics
@@ -60,12 +62,13 @@ Public Class Form1
                 Dim f As Rectangle
                 ' x_access and y_access are never moved in this branch, so the rectangle always
                 ' spans from the MouseDown anchor to the cursor.
-                f = New Rectangle(x_access, y_access, e.X - x_access, e.Y - y_access)
+                f = New Rectangle(Math.Min(x_access, e.X), Math.Min(y_access, e.Y), Math.Abs(e.X - x_access), Math.Abs(e.Y - y_access))
                 If ObjType = 3 Then
                     g.DrawEllipse(myPen, f) 'in circle case
                 Else
                     g.DrawRectangle(myPen, f) ' in rectangle case
                 End If
+                g.Dispose()
                 xdummy_access = e.X
                 ydummy_access = e.Y
             End If
@@ -83,12 +86,14 @@ Public Class Form1
         ' here because MouseMove already drew them.
         If ObjType = 2 Then ' End of rectangle case draw Rectangle
             g = Graphics.FromImage(bmp)
-            f = New Rectangle(x_access, y_access, e.X - x_access, e.Y - y_access)
+            f = New Rectangle(Math.Min(x_access, e.X), Math.Min(y_access, e.Y), Math.Abs(e.X - x_access), Math.Abs(e.Y - y_access))
             g.DrawRectangle(myPen, f)
+            g.Dispose()
             PictureBox1.Image = bmp
         ElseIf ObjType = 3 Then ' End of circle case draw circle
             g = Graphics.FromImage(bmp)
             g.DrawEllipse(myPen, x_access, y_access, e.X - x_access, e.Y - y_access)
+            g.Dispose()
             PictureBox1.Image = bmp
 
 

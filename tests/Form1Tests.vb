@@ -71,14 +71,22 @@ Public Class Form1Tests
         Mouse("Move", 60, 50)
         Assert.True(Near(f.PictureBox1.Image, 40, 50, Color.Red))
         Assert.False(Near(canvas, 40, 50, Color.Red))
+        Dim firstPreview = f.PictureBox1.Image
         Mouse("Move", 70, 60)
         Assert.False(Near(f.PictureBox1.Image, 40, 50, Color.Red))
+        Assert.Throws(Of ArgumentException)(Function() firstPreview.Width)
         Mouse("Up", 100, 80)
         Assert.Same(canvas, f.PictureBox1.Image)
         Assert.True(Near(canvas, 60, 80, Color.Red))
         Assert.False(Near(canvas, 40, 50, Color.Red))
         Assert.False(Near(canvas, 45, 60, Color.Red))
         Assert.Equal(cornerDrawn, Near(canvas, 100, 80, Color.Red))
+        ' Dragged up and to the left, from (300,200) to (200,120): both shapes touch (250,120).
+        Mouse("Down", 300, 200)
+        Mouse("Move", 200, 120)
+        Assert.True(Near(f.PictureBox1.Image, 250, 120, Color.Red))
+        Mouse("Up", 200, 120)
+        Assert.True(Near(canvas, 250, 120, Color.Red))
     End Sub
 
     <Fact>
