@@ -14,13 +14,13 @@ Public Class Form1
     Dim ObjType As Integer
     Dim flag As Boolean
     Dim bmp, bmpnew As Bitmap
-    Dim x_access, y_access As Int32 ' current X,Y coords
+    Dim startX, startY As Int32 ' where the drag, or the last line segment, started
     Dim xdummy_access, ydummy_access As Int32
 
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         flag = True
-        x_access = e.X
-        y_access = e.Y
+        startX = e.X
+        startY = e.Y
         xdummy_access = e.X
         ydummy_access = e.Y
 
@@ -46,10 +46,10 @@ Public Class Form1
                 g = Graphics.FromImage(bmp)
                 ' Lines are drawn straight onto bmp. The start point then moves to the current
                 ' point, so the segments chain into one freehand stroke.
-                g.DrawLine(myPen, x_access, y_access, e.X, e.Y)
+                g.DrawLine(myPen, startX, startY, e.X, e.Y)
                 g.Dispose()
-                x_access = e.X
-                y_access = e.Y
+                startX = e.X
+                startY = e.Y
             Else
                 myPen.Width = TBPixcelSize.Value
                 ' Each move copies the committed canvas, so the shape preview is drawn on the
@@ -60,9 +60,9 @@ Public Class Form1
                 Dim g As Graphics
                 g = Graphics.FromImage(bmpnew)
                 Dim f As Rectangle
-                ' x_access and y_access are never moved in this branch, so the rectangle always
+                ' startX and startY are never moved in this branch, so the rectangle always
                 ' spans from the MouseDown anchor to the cursor.
-                f = New Rectangle(Math.Min(x_access, e.X), Math.Min(y_access, e.Y), Math.Abs(e.X - x_access), Math.Abs(e.Y - y_access))
+                f = New Rectangle(Math.Min(startX, e.X), Math.Min(startY, e.Y), Math.Abs(e.X - startX), Math.Abs(e.Y - startY))
                 If ObjType = 3 Then
                     g.DrawEllipse(myPen, f) 'in circle case
                 Else
@@ -86,13 +86,13 @@ Public Class Form1
         ' here because MouseMove already drew them.
         If ObjType = 2 Then ' End of rectangle case draw Rectangle
             g = Graphics.FromImage(bmp)
-            f = New Rectangle(Math.Min(x_access, e.X), Math.Min(y_access, e.Y), Math.Abs(e.X - x_access), Math.Abs(e.Y - y_access))
+            f = New Rectangle(Math.Min(startX, e.X), Math.Min(startY, e.Y), Math.Abs(e.X - startX), Math.Abs(e.Y - startY))
             g.DrawRectangle(myPen, f)
             g.Dispose()
             PictureBox1.Image = bmp
         ElseIf ObjType = 3 Then ' End of circle case draw circle
             g = Graphics.FromImage(bmp)
-            g.DrawEllipse(myPen, x_access, y_access, e.X - x_access, e.Y - y_access)
+            g.DrawEllipse(myPen, startX, startY, e.X - startX, e.Y - startY)
             g.Dispose()
             PictureBox1.Image = bmp
 
