@@ -15,14 +15,11 @@ Public Class Form1
     Dim flag As Boolean
     Dim bmp, bmpnew As Bitmap
     Dim startX, startY As Int32 ' where the drag, or the last line segment, started
-    Dim xdummy_access, ydummy_access As Int32
 
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         flag = True
         startX = e.X
         startY = e.Y
-        xdummy_access = e.X
-        ydummy_access = e.Y
 
     End Sub
 
@@ -69,8 +66,6 @@ Public Class Form1
                     g.DrawRectangle(myPen, f) ' in rectangle case
                 End If
                 g.Dispose()
-                xdummy_access = e.X
-                ydummy_access = e.Y
             End If
         End If
     End Sub
