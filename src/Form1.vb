@@ -12,12 +12,12 @@ Public Class Form1
 
     Dim myPen As New Pen(Color.Red) ' set pen color
     Dim ObjType As Integer
-    Dim flag As Boolean
+    Dim isDrawing As Boolean
     Dim bmp, bmpnew As Bitmap
     Dim startX, startY As Int32 ' where the drag, or the last line segment, started
 
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
-        flag = True
+        isDrawing = True
         startX = e.X
         startY = e.Y
 
@@ -30,7 +30,7 @@ Public Class Form1
         'to draw a drawing shapes then dont draw them straight but instead
         'draw a drawing shape temporary first and let them changes  as
         'Mouse move. see form for more clear idea. 
-        If flag Then
+        If isDrawing Then
             ' ObjType 1 is a line, 2 a rectangle and 3 an ellipse. Any value other than 1 or 3 is
             ' drawn as a rectangle.
             If ObjType = 1 Then  ' in case of line
@@ -73,7 +73,7 @@ Public Class Form1
     Private Sub PictureBox1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         Dim g As Graphics
         Dim f As Rectangle
-        flag = False
+        isDrawing = False
         myPen.Width = TBPixcelSize.Value
 
         ' This commits the final shape onto bmp from the anchor to the release point. For example,
