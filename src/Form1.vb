@@ -99,24 +99,24 @@ Public Class Form1
     End Sub
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-        Dim FilestreamFileType As System.IO.FileStream
-        Dim SSaveFileDialog As New SaveFileDialog()
-        SSaveFileDialog.Filter = "Gif Image|*.gif|Bitmap Image|*.Bmp|Jpeg Image|*.jpg"
-        SSaveFileDialog.Title = "Save MelreRia GDI+ Draw Pad Image File"
-        SSaveFileDialog.ShowDialog()
+        Dim imageStream As System.IO.FileStream
+        Dim saveDialog As New SaveFileDialog()
+        saveDialog.Filter = "Gif Image|*.gif|Bitmap Image|*.Bmp|Jpeg Image|*.jpg"
+        saveDialog.Title = "Save MelreRia GDI+ Draw Pad Image File"
+        saveDialog.ShowDialog()
         ' FileName stays empty when the dialog is cancelled, so nothing is saved.
-        If SSaveFileDialog.FileName <> "" Then
-            FilestreamFileType = CType(SSaveFileDialog.OpenFile(), System.IO.FileStream)
+        If saveDialog.FileName <> "" Then
+            imageStream = CType(saveDialog.OpenFile(), System.IO.FileStream)
             ' FilterIndex is 1-based and follows the order of the entries in Filter.
-            Select Case SSaveFileDialog.FilterIndex
+            Select Case saveDialog.FilterIndex
                 Case 1
-                    PictureBox1.Image.Save(FilestreamFileType, System.Drawing.Imaging.ImageFormat.Gif)
+                    PictureBox1.Image.Save(imageStream, System.Drawing.Imaging.ImageFormat.Gif)
                 Case 2
-                    PictureBox1.Image.Save(FilestreamFileType, System.Drawing.Imaging.ImageFormat.Bmp)
+                    PictureBox1.Image.Save(imageStream, System.Drawing.Imaging.ImageFormat.Bmp)
                 Case 3
-                    PictureBox1.Image.Save(FilestreamFileType, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    PictureBox1.Image.Save(imageStream, System.Drawing.Imaging.ImageFormat.Jpeg)
             End Select
-            FilestreamFileType.Close()
+            imageStream.Close()
         End If
     End Sub
 
