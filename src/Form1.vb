@@ -99,14 +99,14 @@ Public Class Form1
     End Sub
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-        Dim imageStream As System.IO.FileStream
+        Dim imageStream As System.IO.Stream
         Dim saveDialog As New SaveFileDialog()
         saveDialog.Filter = "Gif Image|*.gif|Bitmap Image|*.Bmp|Jpeg Image|*.jpg"
         saveDialog.Title = "Save MelreRia GDI+ Draw Pad Image File"
         saveDialog.ShowDialog()
         ' FileName stays empty when the dialog is cancelled, so nothing is saved.
         If saveDialog.FileName <> "" Then
-            imageStream = CType(saveDialog.OpenFile(), System.IO.FileStream)
+            imageStream = saveDialog.OpenFile()
             ' FilterIndex is 1-based and follows the order of the entries in Filter.
             Select Case saveDialog.FilterIndex
                 Case 1
